@@ -11,4 +11,12 @@ Friend Module TheApp
         Dim unused = Started.Value
         Return DirectCast(Window.Current.Content, Frame)
     End Function
+
+    Friend Function Named(Of T)(name As String) As T
+        Return DirectCast(DirectCast(Shown().Content, MainPage).FindName(name), T)
+    End Function
+
+    Friend Function Photos() As List(Of ImageInfo)
+        Return DirectCast(Named(Of ListBox)("ListBox1").ItemsSource, List(Of ImageInfo))
+    End Function
 End Module
