@@ -24,7 +24,8 @@ Public NotInheritable Class MainPage
     End Sub
 
     Private Sub ListBox1_SelectionChanged(sender As Object, e As Windows.UI.Xaml.Controls.SelectionChangedEventArgs) Handles ListBox1.SelectionChanged
-        ' Requires a selected item; the cast of an empty selection gives Nothing.
+        ' An empty selection (the entry was deselected) leaves the last photo shown.
+        If ListBox1.SelectedItem Is Nothing Then Return
         Dim ウチナーム = CType(ListBox1.SelectedItem, ImageInfo).画像名
         'explain
         Dim 説明 = CType(ListBox1.SelectedItem, ImageInfo).説明

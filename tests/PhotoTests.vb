@@ -22,6 +22,9 @@ Public Class PhotoTests
         Assert.Equal(Colors.Gold, DirectCast(text.Foreground, SolidColorBrush).Color)
         Assert.Equal((350.0, TextWrapping.Wrap, TextAlignment.Left), (text.Width, text.TextWrapping, text.TextAlignment))
         Assert.Equal(("0:0:4", 10.0, 100.0, 50.0, True), (container.Duration, container.PulseScale, container.RadiusX, container.RadiusY, container.IsAnimating))
+
+        list.SelectedItem = Nothing
+        Assert.Same(panel, container.RotatingContent)
     End Sub
 
     <Fact>
