@@ -14,19 +14,19 @@ Public NotInheritable Class MainPage
     Protected Overrides Sub OnNavigatedTo(ByVal e As NavigationEventArgs)
         'xmlファイル読み込み
         xmldoc = XElement.Load("photo_etc.xml")
-        Dim 情報書籍 As New List(Of ImageInfo)
-        For Each 要素 In From kujoを含む情報 In xmldoc.Descendants("情報")
-            情報書籍.Add(New ImageInfo With {
+        Dim 画像情報 As New List(Of ImageInfo)
+        For Each 要素 In From 情報 In xmldoc.Descendants("情報")
+            画像情報.Add(New ImageInfo With {
            .画像名 = "ms-appx:///Images/" & 要素.Element("画像名").Value,
            .説明 = 要素.Element("説明").Value})
         Next
-        ListBox1.ItemsSource = 情報書籍
+        ListBox1.ItemsSource = 画像情報
     End Sub
 
     Private Sub ListBox1_SelectionChanged(sender As Object, e As Windows.UI.Xaml.Controls.SelectionChangedEventArgs) Handles ListBox1.SelectionChanged
         ' An empty selection (the entry was deselected) leaves the last photo shown.
         If ListBox1.SelectedItem Is Nothing Then Return
-        Dim ウチナーム = CType(ListBox1.SelectedItem, ImageInfo).画像名
+        Dim 画像名 = CType(ListBox1.SelectedItem, ImageInfo).画像名
         'explain
         Dim 説明 = CType(ListBox1.SelectedItem, ImageInfo).説明
         Dim 画像 As New Windows.UI.Xaml.Controls.Image
@@ -34,7 +34,7 @@ Public NotInheritable Class MainPage
             .Width = 320
             .Height = 240
             ' Absolute works here only because the full ms-appx URI was built when loading.
-            .Source = New Windows.UI.Xaml.Media.Imaging.BitmapImage(New Uri(ウチナーム, UriKind.Absolute))
+            .Source = New Windows.UI.Xaml.Media.Imaging.BitmapImage(New Uri(画像名, UriKind.Absolute))
         End With
 
         Dim 解説 As New Windows.UI.Xaml.Controls.TextBlock
